@@ -72,17 +72,6 @@ Partial Public Class Frmain
     Public UNITE_V As Single
     Public NOM_DICO As String
 
-    ''' <summary>
-    ''' ANSI entry point, so file names and arguments are converted to the system code page before
-    ''' the call. A return above 32 means success; 32 or below is an error code.
-    ''' </summary>
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" (ByVal hwnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
-    ''' <summary>
-    ''' ANSI entry point. The caller passes a String already filled to nSize characters. The return
-    ''' is the path length copied, a larger required size if the buffer is too short, or 0 on
-    ''' failure, so the buffer must be trimmed to that length.
-    ''' </summary>
-    Private Declare Function GetWindowsDirectory Lib "kernel32" Alias "GetWindowsDirectoryA" (ByVal lpBuffer As String, ByVal nSize As Integer) As Integer
 #End Region
 
 End Class

@@ -277,7 +277,7 @@ filllarge:
 		
 	End Sub
 
-Public Sub aide_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles aide.Click
+Public Sub aide_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles aide.Click, PictureAide.Click
     System.Windows.Forms.Help.ShowHelp(Me, "Motamo-Help.chm")
 End Sub
 
@@ -300,7 +300,7 @@ End Sub
 
 	End Sub
 	
-	Private Sub Combo2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Combo2.Leave
+	Private Sub Combo2_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Combo2.Leave, Combo2.SelectedIndexChanged
         If CDbl(result.Tag) = 0 Then
             If Val(Combo2.Text) > 6 Then
                 Dim rep As Boolean
@@ -321,7 +321,7 @@ End Sub
         deve.ShowDialog()
 	End Sub
 
-    Private Sub di_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
+    Private Sub di_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.Shown
         SaisieCBox.Focus()
     End Sub
 	
@@ -369,12 +369,7 @@ End Sub
                 col5()
         End Select
 
-        ' NOM_DICO names the .MDB file opened from the program's folder.
-        Select Case GetSetting("CatrootB", "cursors", "cid", "0")
-            Case 0 : NOM_DICO = "bd2pass_sowpod2" : Label1.Text = "Dictionary: SOWPODS" : SOWPODSMenu.Checked = True
-            Case 1 : NOM_DICO = "bd2pass_twl06" : Label1.Text = "Dictionary: TWL06" : TWLMenu.Checked = True
-            Case 2 : NOM_DICO = "bd2pass_en" : Label1.Text = "Dictionary: ENABLE" : ENABLEMenu.Checked = True
-        End Select
+        ChoisirLexique(GetSetting("CatrootB", "cursors", "cid", "0"))
 
         Dim version As New Microsoft.VisualBasic.Compatibility.VB6.FixedLengthString(128)
         lngRC = GetWindowsDirectory(version.Value, 128)
@@ -451,6 +446,25 @@ End Sub
 
     End Sub
 
+    ''' <summary>Lexicon cid (0 SOWPODS, 1 TWL06, 2 ENABLE): the file searched, Label1 and the one checked item.</summary>
+    Private Sub ChoisirLexique(ByVal cid As Short)
+        SOWPODSMenu.Checked = False
+        TWLMenu.Checked = False
+        ENABLEMenu.Checked = False
+        ' NOM_DICO names the .MDB file opened from the program's folder.
+        Select Case cid
+            Case 0 : NOM_DICO = "bd2pass_sowpod2" : Label1.Text = "Dictionary: SOWPODS" : SOWPODSMenu.Checked = True
+            Case 1 : NOM_DICO = "bd2pass_twl06" : Label1.Text = "Dictionary: TWL06" : TWLMenu.Checked = True
+            Case 2 : NOM_DICO = "bd2pass_en" : Label1.Text = "Dictionary: ENABLE" : ENABLEMenu.Checked = True
+        End Select
+    End Sub
+
+    Private Sub Lexique_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SOWPODSMenu.Click, TWLMenu.Click, ENABLEMenu.Click
+        Dim cid As Short = Array.IndexOf(New Object() {SOWPODSMenu, TWLMenu, ENABLEMenu}, eventSender)
+        ChoisirLexique(cid)
+        SaveSetting("CatrootB", "cursors", "cid", cid)
+    End Sub
+
     Private Sub di_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
     Private Sub Form_Terminate_Renamed()
@@ -463,7 +477,7 @@ End Sub
         Form3.ShowDialog()
     End Sub
 
-    Private Sub Image5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Image5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureSite.Click
         Dim sUrl As String
         sUrl = ShellExecute(0, "Open", "http://www.wordtools.example/logic2uk.html", "", "", 1)
     End Sub

@@ -348,6 +348,10 @@ Partial Public Class Frmain
             End If
         Next i
         SaisieCBox.Text = Strings.Left(letter_i, SaisieCBox.MaxLength)
+        SaisieCBox_Leave(eventSender, eventArgs)
+    End Sub
+
+    Private Sub SaisieCBox_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaisieCBox.Leave
         ' The history list gets a new top entry only when it differs from the current top, so
         ' reselecting the same line adds no repeat.
         If SaisieCBox.Items.Count > 0 Then
@@ -379,6 +383,22 @@ Partial Public Class Frmain
             PrintDocument1.Print()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' One page of result lines from NB_DEJA_IMPRIME on: 240 a page, in four columns of 60, the
+    ''' count RImp_Click announces.
+    ''' </summary>
+    Private Sub PrintDocument1_PrintPage(ByVal eventSender As System.Object, ByVal eventArgs As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
+        Dim police As New Font("Courier New", 8)
+        Dim zone As Rectangle = eventArgs.MarginBounds
+        Dim i As Short
+        For i = 0 To 239
+            If NB_DEJA_IMPRIME >= result.Items.Count Then Exit For
+            eventArgs.Graphics.DrawString(VB6.GetItemString(result, NB_DEJA_IMPRIME), police, Brushes.Black, zone.Left + (i \ 60) * zone.Width / 4, zone.Top + (i Mod 60) * zone.Height / 60)
+            NB_DEJA_IMPRIME = NB_DEJA_IMPRIME + 1
+        Next i
+        eventArgs.HasMorePages = NB_DEJA_IMPRIME < result.Items.Count
     End Sub
 #End Region
 #Region "Code Rverifier_Click: VerifyValidity"
@@ -433,9 +453,9 @@ Partial Public Class Frmain
     ''' The draw-size list runs from length − 1 down to 2 and is filled only for more than 3
     ''' characters. 5 letters give 4, 3, 2 with 4 preselected.
     ''' </summary>
-    Private Sub saisie_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles saisie.TextChanged
+    Private Sub saisie_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaisieCBox.TextChanged, SaisieCBox.SelectedIndexChanged
         nblettre.Items.Clear()
-        Dim flag As Short = Len(saisie.Text)
+        Dim flag As Short = Len(SaisieCBox.Text)
         Dim i As Short
         If flag > 0 Then
             RCommand5.Text = Str(flag) & " + 1"
@@ -447,7 +467,7 @@ Partial Public Class Frmain
         Else
             nblettre.Text = "n"
         End If
-        If Len(saisie.Text) > 3 Then
+        If Len(SaisieCBox.Text) > 3 Then
             nblettre.Text = flag - 1
             For i = flag - 1 To 2 Step -1
                 nblettre.Items.Add(CStr(i))

@@ -1,0 +1,40 @@
+''' <summary>
+''' Order > Unlock: takes the unlock code and keeps it in record 4 of tappls.eax, where di_Load
+''' reads it at the next start. Only di_Load's check decides whether the code registers.
+''' </summary>
+Public Class deve
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents Code As New TextBox()
+    Public WithEvents Valider As New Button()
+
+    Public Sub New()
+        Dim number As New Label()
+        number.AutoSize = True
+        number.Location = New Point(20, 20)
+        number.Text = "Your number: " & GetSetting("CatrootB", "cdesk", "phv4", "0") & vbCrLf & vbCrLf & "Unlock code:"
+        Code.Location = New Point(20, 75)
+        Code.MaxLength = 13
+        Code.Width = 150
+        Valider.Location = New Point(190, 74)
+        Valider.Text = "OK"
+        Me.AcceptButton = Valider
+        Me.ClientSize = New Size(300, 120)
+        Me.Controls.AddRange(New Control() {number, Code, Valider})
+        Me.FormBorderStyle = FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.StartPosition = FormStartPosition.CenterParent
+        Me.Text = "Unlock"
+    End Sub
+
+    Private Sub Valider_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Valider.Click
+        Dim fileNumber As Integer = FreeFile()
+        ' The same file, mode and record length as di_Load opens.
+        FileOpen(fileNumber, IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "System", "tappls.eax"), OpenMode.Random, , OpenShare.Default, 15)
+        FilePut(fileNumber, Code.Text, 4)
+        FileClose(fileNumber)
+        MsgBox("The code takes effect at the next start of Motamo.", MsgBoxStyle.OkOnly, "Unlock")
+        Me.Close()
+    End Sub
+End Class
