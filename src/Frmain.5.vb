@@ -393,9 +393,11 @@ Partial Public Class Frmain
         Dim police As New Font("Courier New", 8)
         Dim zone As Rectangle = eventArgs.MarginBounds
         Dim i As Short
+        ' The margins are in hundredths of an inch: the lines are placed in points.
+        eventArgs.Graphics.PageUnit = GraphicsUnit.Point
         For i = 0 To 239
             If NB_DEJA_IMPRIME >= result.Items.Count Then Exit For
-            eventArgs.Graphics.DrawString(VB6.GetItemString(result, NB_DEJA_IMPRIME), police, Brushes.Black, zone.Left + (i \ 60) * zone.Width / 4, zone.Top + (i Mod 60) * zone.Height / 60)
+            eventArgs.Graphics.DrawString(VB6.GetItemString(result, NB_DEJA_IMPRIME), police, Brushes.Black, (zone.Left + (i \ 60) * zone.Width / 4) * 0.72, (zone.Top + (i Mod 60) * zone.Height / 60) * 0.72)
             NB_DEJA_IMPRIME = NB_DEJA_IMPRIME + 1
         Next i
         eventArgs.HasMorePages = NB_DEJA_IMPRIME < result.Items.Count

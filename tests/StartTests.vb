@@ -6,6 +6,7 @@ Public Class StartTests
             Assert.That(f.Text, Iz.EqualTo("Motamo - Trial version limited to 6 letters"))
             Assert.That(f.Label1.Text, Iz.EqualTo("Dictionary: SOWPODS"))
             Assert.That(f.SaisieCBox.MaxLength, Iz.EqualTo(6))
+            Assert.That(f.SaisieCBox.Focused, Iz.True)
         End Using
     End Sub
 

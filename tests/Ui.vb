@@ -62,15 +62,18 @@ Public Module Ui
         Return Handle(action, Sub(dialog, n) dialog.DialogResult = answers(Math.Min(n, answers.Length - 1)))
     End Function
 
-    ''' <summary>Runs the action, and hands each dialog that it opens to handler.</summary>
+    ''' <summary>Runs the action, and hands each dialog that it opens, the top one first, to handler.</summary>
     Public Function Handle(ByVal action As Action, ByVal handler As Action(Of Form, Integer)) As List(Of String)
         Dim seen As New List(Of String)
+        Dim handled As New List(Of Form)
         Dim timer As New Timer()
         timer.Interval = 50
         AddHandler timer.Tick,
             Sub()
-                For Each dialog As Form In Application.OpenForms
-                    If dialog.Modal AndAlso dialog.Visible AndAlso dialog.DialogResult = DialogResult.None Then
+                For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+                    Dim dialog As Form = Application.OpenForms(i)
+                    If dialog.Modal AndAlso dialog.Visible AndAlso Not handled.Contains(dialog) Then
+                        handled.Add(dialog)
                         seen.Add(dialog.Text & ": " & Said(dialog))
                         handler(dialog, seen.Count - 1)
                         Exit For
@@ -104,8 +107,8 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' A program that only writes down how it was called, one line "folder|arguments" a call, in
-    ''' the file that this returns.
+    ''' A program, first on the PATH, that only writes down how it was called, one line
+    ''' "folder|arguments" a call, in the file that this returns.
     ''' </summary>
     Public Function Recorder(ByVal program As String) As String
         Dim dir As String = Path.Combine(Folder, "recorders")
@@ -114,6 +117,9 @@ Public Module Ui
         File.WriteAllText(script, "#!/bin/sh" & vbLf & "echo ""$PWD|$*"" >> ""$0.log""" & vbLf)
         Run("chmod", "+x", script)
         File.Delete(script & ".log")
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(dir) Then
+            Environment.SetEnvironmentVariable("PATH", dir & ":" & Environment.GetEnvironmentVariable("PATH"))
+        End If
         Return script & ".log"
     End Function
 
