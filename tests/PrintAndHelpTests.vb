@@ -56,6 +56,7 @@ Public Class PrintAndHelpTests
     Public Sub HelpMenuAndPictureHandTheHelpFileBesideTheProgramToTheViewer()
         Dim log As String = Recorder("help-viewer")
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", log.Substring(0, log.Length - 4))
+        Environment.CurrentDirectory = Folder ' start.sh starts the program from its folder
         Using f = Start()
             f.aide.PerformClick()
             Raise(f.PictureAide, "OnClick", EventArgs.Empty)
