@@ -3,29 +3,17 @@
 ''' reads it at the next start. Only di_Load's check decides whether the code registers.
 ''' </summary>
 Public Class deve
-    Inherits System.Windows.Forms.Form
+    Inherits Dialogue
 
-    Public WithEvents Code As New TextBox()
-    Public WithEvents Valider As New Button()
+    Public ReadOnly Code As New TextBox()
 
     Public Sub New()
-        Dim number As New Label()
-        number.AutoSize = True
-        number.Location = New Point(20, 20)
-        number.Text = "Your number: " & GetSetting("CatrootB", "cdesk", "phv4", "0") & vbCrLf & vbCrLf & "Unlock code:"
+        MyBase.New("Unlock", "Your number: " & GetSetting("CatrootB", "cdesk", "phv4", "0") & vbCrLf & vbCrLf & "Unlock code:", New Size(300, 120))
         Code.Location = New Point(20, 75)
         Code.MaxLength = 13
         Code.Width = 150
         Valider.Location = New Point(190, 74)
-        Valider.Text = "OK"
-        Me.AcceptButton = Valider
-        Me.ClientSize = New Size(300, 120)
-        Me.Controls.AddRange(New Control() {number, Code, Valider})
-        Me.FormBorderStyle = FormBorderStyle.FixedDialog
-        Me.MaximizeBox = False
-        Me.MinimizeBox = False
-        Me.StartPosition = FormStartPosition.CenterParent
-        Me.Text = "Unlock"
+        Me.Controls.Add(Code)
     End Sub
 
     Private Sub Valider_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Valider.Click
@@ -35,6 +23,5 @@ Public Class deve
         FilePut(fileNumber, Code.Text, 4)
         FileClose(fileNumber)
         MsgBox("The code takes effect at the next start of Motamo.", MsgBoxStyle.OkOnly, "Unlock")
-        Me.Close()
     End Sub
 End Class
