@@ -18,13 +18,16 @@ Public Class EventTests
     End Sub
 
     <Test>
-    Public Sub PickingFromTheHistoryFillsTheDrawSizesAndTheNPlusOneCaption()
+    Public Sub TypingOrPickingFromTheHistoryFillsTheDrawSizesAndTheNPlusOneCaption()
         Using f = Start()
-            f.SaisieCBox.Items.Add("HOUSE")
-            f.SaisieCBox.SelectedIndex = 0
+            f.SaisieCBox.Text = "HOUSE"
             Assert.That(Lines(f.nblettre), Iz.EqualTo(New String() {"4", "3", "2"}))
             Assert.That(f.nblettre.Text, Iz.EqualTo("4"))
             Assert.That(f.RCommand5.Text, Iz.EqualTo(" 5 + 1"))
+            f.SaisieCBox.Items.Add("RATE")
+            f.SaisieCBox.SelectedIndex = 0
+            Assert.That(Lines(f.nblettre), Iz.EqualTo(New String() {"3", "2"}))
+            Assert.That(f.RCommand5.Text, Iz.EqualTo(" 4 + 1"))
         End Using
     End Sub
 
