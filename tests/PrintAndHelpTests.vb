@@ -26,31 +26,18 @@ Public Class PrintAndHelpTests
             Assert.That(said(0), Does.StartWith("printing  2 page(s): Please make sure your printer is ready"))
         End Using
         Dim pdf As String = Nothing
-        Dim info As String = ""
+        Dim info As String = Nothing
         Assert.That(WaitFor(Function()
                                 Dim made = Directory.GetFiles(folder, "*.pdf").Except(before).ToList()
                                 If made.Count = 0 Then Return False
                                 pdf = made(0)
                                 info = Output("pdfinfo", pdf)
-                                Return info.Contains("Pages:")
+                                Return info IsNot Nothing AndAlso info.Contains("Pages:")
                             End Function), Iz.True)
         Assert.That(info, Does.Match("Pages:\s+2\s"))
-        Dim text As String() = Output("pdftotext", "-raw", pdf, "-").Split(New Char() {ControlChars.Lf, ControlChars.FormFeed}, StringSplitOptions.RemoveEmptyEntries)
+        Dim text As String() = Run("pdftotext", "-raw", pdf, "-").Split(New Char() {ControlChars.Lf, ControlChars.FormFeed}, StringSplitOptions.RemoveEmptyEntries)
         Assert.That(text, Iz.EqualTo(expected))
     End Sub
-
-    ''' <summary>What a program prints, or "" when it fails (a PDF still being written).</summary>
-    Private Function Output(ByVal program As String, ByVal ParamArray args As String()) As String
-        Dim info As New ProcessStartInfo(program, """" & String.Join(""" """, args) & """")
-        info.UseShellExecute = False
-        info.RedirectStandardOutput = True
-        info.RedirectStandardError = True
-        Using p As Process = Process.Start(info)
-            Dim text As String = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
-            Return If(p.ExitCode = 0, text, "")
-        End Using
-    End Function
 
     <Test>
     Public Sub HelpMenuAndPictureHandTheHelpFileBesideTheProgramToTheViewer()

@@ -19,14 +19,20 @@ Public Module Ui
     End Sub
 
     Public Function Run(ByVal program As String, ByVal ParamArray args As String()) As String
+        Dim text As String = Output(program, args)
+        Assert.That(text, Iz.Not.Null, program)
+        Return text
+    End Function
+
+    ''' <summary>What a program prints, or Nothing when it fails (a PDF still being written).</summary>
+    Public Function Output(ByVal program As String, ByVal ParamArray args As String()) As String
         Dim info As New ProcessStartInfo(program, """" & String.Join(""" """, args) & """")
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         Using p As Process = Process.Start(info)
-            Dim output As String = p.StandardOutput.ReadToEnd()
+            Dim text As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
-            Assert.That(p.ExitCode, Iz.EqualTo(0), program)
-            Return output
+            Return If(p.ExitCode = 0, text, Nothing)
         End Using
     End Function
 
