@@ -12,9 +12,13 @@ fi
 npm ci --no-audit --no-fund
 bash printer.sh
 dotnet build tests/Motamo.Tests.vbproj
-# The tests keep their settings and unlock file apart from the user's own.
-export MONO_IOMAP=all MONO_REGISTRY_PATH="$(mktemp -d)" XDG_CONFIG_HOME="$(mktemp -d)"
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/nunit.consolerunner/3.16.3/tools/nunit3-console.exe"
+# The tests keep their settings (Mono's registry, under $HOME/.mono) and unlock file apart from the
+# user's own. cups-pdf prints to the user's home in the password database, which $HOME/PDF points at.
+pdf="$(getent passwd "$(id -u)" | cut -d: -f6)/PDF"
+mkdir -p "$pdf"
+export MONO_IOMAP=all HOME="$(mktemp -d)" XDG_CONFIG_HOME="$(mktemp -d)"
+ln -s "$pdf" "$HOME/PDF"
 status=0
 xvfb-run -a -s "-screen 0 1024x768x24" mono "$runner" tests/bin/Debug/net48/Motamo.Tests.dll \
   --noresult --workers=1 | tee /tmp/motamo-tests.log || status=$?
