@@ -301,7 +301,7 @@ Partial Public Class Frmain
         End If
 
 
-        For h = 0 To hidelist.Items.Count
+        For h = 0 To hidelist.Items.Count - 1
             result.Items.Add("     " & VB6.GetItemString(hidelist, h))
         Next h
         ' This clears the whole result list, including lines left by earlier searches.

@@ -219,9 +219,11 @@ Suite:
             y = min(nbdelig, y)
         End If
 
-        ' The minimum length can never be below the number of fixed positions. Example: "C*T" with
-        ' lengths 2 to 6 gives X = 2 and y = 6, so tab2 to tab6 are queried.
+        ' The minimum length can never be below the number of fixed positions, nor below 2, the
+        ' shortest table. Example: "C*T" with lengths 2 to 6 gives X = 2 and y = 6, so tab2 to tab6
+        ' are queried.
         X = max(nbdelig, X)
+        If X < 2 Then X = 2
 
         ' One query per length into tables named tab2 to tab9, stored from cmds(1) onward; y - X +
         ' 1 must stay at most 10. If X exceeds y no query runs, f stays 0 and "No solution" is
@@ -250,7 +252,9 @@ Suite:
                 result.Items.Add(mot)
                 On Error GoTo 0
             Loop
+            rdr0(i).Close()
         Next i
+        cxn.Close()
         If f = 0 Then
             result.Items.Add("No solution")
         Else
@@ -260,6 +264,8 @@ Suite:
 		Label8.Visible = False
         Exit Sub
 filllarge:
+        rdr0(i).Close()
+        cxn.Close()
         Label8.Visible = False
         nb_anag.Text = "Number of words : " & result.Items.Count
         nb_anag.Visible = True

@@ -257,7 +257,7 @@ Partial Public Class Frmain
                 result.Items.Add(classe_mot & " =")
                 result.Items.Add("")
             End If
-            For i = 0 To hidelist.Items.Count
+            For i = 0 To hidelist.Items.Count - 1
                 result.Items.Add(VB6.GetItemString(hidelist, i))
             Next i
             Label8.Visible = False
@@ -326,6 +326,7 @@ Partial Public Class Frmain
         Dim tab(18) As String
         Dim letter_i As String = ""
         h = result.SelectedIndex
+        If h < 0 Then Exit Sub
         Dim mot As String = LCase(Trim(VB6.GetItemString(result, h)))
         '----------------------------- DELETE +
         For i = 1 To Len(mot)

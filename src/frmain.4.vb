@@ -81,7 +81,7 @@ Partial Public Class Frmain
                 Label6.Top = ((C + 8) * UNITE_V)
                 Label6.Left = ((R + 156) * UNITE_H)
                 Label2.Top = ((C + 37) * UNITE_V)
-                Label2.Left = ((R + 20) * UNITE_V)
+                Label2.Left = ((R + 20) * UNITE_H)
                 Label3.Top = ((C + 87) * UNITE_V)
                 Label3.Left = ((R + 20) * UNITE_H)
                 Label4.Top = ((C + 137) * UNITE_V)

@@ -65,7 +65,7 @@ Namespace System.Data.OleDb
                 parameter.Value = value
                 command.Parameters.Add(parameter)
             Next
-            Return New OleDbDataReader(command.ExecuteReader())
+            Return New OleDbDataReader(command)
         End Function
     End Class
 
@@ -79,10 +79,12 @@ Namespace System.Data.OleDb
     End Class
 
     Public Class OleDbDataReader
+        Private ReadOnly m_Command As SqliteCommand
         Private ReadOnly m_Reader As SqliteDataReader
 
-        Friend Sub New(ByVal reader As SqliteDataReader)
-            m_Reader = reader
+        Friend Sub New(ByVal command As SqliteCommand)
+            m_Command = command
+            m_Reader = command.ExecuteReader()
         End Sub
 
         Public Function Read() As Boolean
@@ -99,8 +101,10 @@ Namespace System.Data.OleDb
             End Get
         End Property
 
+        ''' <summary>Releases the statement too, so that closing the connection lets go of the file.</summary>
         Public Sub Close()
             m_Reader.Close()
+            m_Command.Dispose()
         End Sub
     End Class
 

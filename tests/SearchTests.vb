@@ -21,7 +21,7 @@ Public Class SearchTests
         Using f = Start()
             f.SaisieCBox.Text = "RATE"
             f.RCommand7.PerformClick()
-            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"RATE =", "", "RATE", "TARE", "TEAR", ""}))
+            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"RATE =", "", "RATE", "TARE", "TEAR"}))
             Assert.That(f.nb_anag.Text, Iz.EqualTo("3 anagram(s)"))
         End Using
     End Sub
@@ -31,10 +31,10 @@ Public Class SearchTests
         Using f = Start()
             f.SaisieCBox.Text = "CA?"
             f.RCommand7.PerformClick()
-            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"CA? =", "", "ACT", "CAT", ""}))
+            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"CA? =", "", "ACT", "CAT"}))
             f.SaisieCBox.Text = "BA*S"
             f.RCommand7.PerformClick()
-            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"BA*S =", "", "BATS", "STAB", "TABS", ""}))
+            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"BA*S =", "", "BATS", "STAB", "TABS"}))
             f.SaisieCBox.Text = "QZX"
             f.RCommand7.PerformClick()
             Assert.That(Lines(f.result), Iz.EqualTo(New String() {"     QZX", "No solution", ""}))
@@ -97,7 +97,7 @@ Public Class SearchTests
             Assert.That(Lines(f.nblettre), Iz.EqualTo(New String() {"4", "3", "2"}))
             f.nblettre.Text = "3"
             f.RCommand9.PerformClick()
-            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"   3-letter:", "     ART", "     ATE", "     EAT", "     RAT", "     TAR", "     TEA", "     "}))
+            Assert.That(Lines(f.result), Iz.EqualTo(New String() {"   3-letter:", "     ART", "     ATE", "     EAT", "     RAT", "     TAR", "     TEA"}))
             Assert.That(f.nb_anag.Text, Iz.EqualTo("Number of words : 6"))
             f.nblettre.Text = "n"
             Dim said = Answer(Sub() f.RCommand9.PerformClick(), DialogResult.OK)
@@ -113,6 +113,7 @@ Public Class SearchTests
             f.RCommand2.PerformClick()
             Assert.That(Lines(f.result), Iz.EqualTo(New String() {"RATE"}))
             Assert.That(f.nb_anag.Text, Iz.EqualTo("Number of words : 1"))
+            Assert.That(Run("ls", "-l", "/proc/" & Process.GetCurrentProcess().Id & "/fd"), Does.Not.Contain(".MDB"))
             Fill(f, "QZ", "", "")
             f.RCommand2.PerformClick()
             Assert.That(Lines(f.result), Iz.EqualTo(New String() {"No solution"}))
@@ -134,6 +135,9 @@ Public Class SearchTests
             f.Combo2.Text = "5"
             f.RCommand2.PerformClick()
             Assert.That(Lines(f.result), Iz.EquivalentTo(New String() {"HOUSE", "BATHS"}))
+            f.Combo1.Text = ""
+            f.RCommand2.PerformClick()
+            Assert.That(Lines(f.result), Iz.EquivalentTo(New String() {"BATH", "HOUSE", "BATHS"}))
         End Using
     End Sub
 

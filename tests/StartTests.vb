@@ -73,6 +73,8 @@ Public Class StartTests
             f.result.SelectedIndex = 0
             f.result.SelectedIndex = 0
             Assert.That(Lines(f.SaisieCBox), Iz.EqualTo(New String() {"rate", "tare"}))
+            f.result.SelectedIndex = -1
+            Assert.That(f.SaisieCBox.Text, Iz.EqualTo("rate"))
         End Using
     End Sub
 
