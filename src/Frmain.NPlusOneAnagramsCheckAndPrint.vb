@@ -456,7 +456,7 @@ Partial Public Class Frmain
     ''' The draw-size list runs from length − 1 down to 2 and is filled only for more than 3
     ''' characters. 5 letters give 4, 3, 2 with 4 preselected.
     ''' </summary>
-    Private Sub saisie_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaisieCBox.TextChanged, SaisieCBox.SelectedIndexChanged
+    Private Sub SaisieCBox_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SaisieCBox.TextChanged, SaisieCBox.SelectedIndexChanged
         nblettre.Items.Clear()
         Dim flag As Short = Len(SaisieCBox.Text)
         Dim i As Short

@@ -327,7 +327,7 @@ End Sub
         deve.ShowDialog()
 	End Sub
 
-    Private Sub di_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.Shown
+    Private Sub Frmain_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated, Me.Shown
         SaisieCBox.Focus()
     End Sub
 	
@@ -335,7 +335,7 @@ End Sub
 
 	End Sub
 	
-    Private Sub di_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub Frmain_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim lngRC, i As Short
         Dim dsn As String
         Dim cmd As OleDbCommand
@@ -471,19 +471,19 @@ End Sub
         SaveSetting("CatrootB", "cursors", "cid", cid)
     End Sub
 
-    Private Sub di_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Frmain_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
     Private Sub Form_Terminate_Renamed()
 
     End Sub
-    Private Sub di_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frmain_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
 
     Public Sub FormulaireEnregistrement_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles FormulaireEnregistrement.Click
         Form3.ShowDialog()
     End Sub
 
-    Private Sub Image5_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureSite.Click
+    Private Sub PictureSite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureSite.Click
         Dim sUrl As String
         sUrl = ShellExecute(0, "Open", "http://www.wordtools.example/logic2uk.html", "", "", 1)
     End Sub

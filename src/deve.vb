@@ -1,6 +1,7 @@
 ''' <summary>
-''' Order > Unlock: takes the unlock code and keeps it in record 4 of tappls.eax, where di_Load
-''' reads it at the next start. Only di_Load's check decides whether the code registers.
+''' Order > Unlock: takes the unlock code and keeps it in record 4 of tappls.eax, where
+''' Frmain_Load reads it at the next start. Only Frmain_Load's check decides whether the code
+''' registers.
 ''' </summary>
 Public Class deve
     Inherits Dialogue
@@ -18,7 +19,7 @@ Public Class deve
 
     Private Sub Valider_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles Valider.Click
         Dim fileNumber As Integer = FreeFile()
-        ' The same file, mode and record length as di_Load opens.
+        ' The same file, mode and record length as Frmain_Load opens.
         FileOpen(fileNumber, IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "System", "tappls.eax"), OpenMode.Random, , OpenShare.Default, 15)
         FilePut(fileNumber, Code.Text, 4)
         FileClose(fileNumber)
