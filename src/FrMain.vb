@@ -43,7 +43,7 @@ Partial Public Class Frmain
     ''' VB6-style control arrays reach their items by index, and a shared handler is told the index
     ''' of the control that raised the event.
     ''' </summary>
-    Public WithEvents aaa As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
+    Public WithEvents theme As Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray
     Public WithEvents oblig1 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
     Public WithEvents interdit1 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray
     Public WithEvents txtNumber1 As Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray

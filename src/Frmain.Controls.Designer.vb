@@ -42,12 +42,12 @@ Partial Class Frmain
     Public WithEvents ContacteAuteur As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents options As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents couleur As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_0 As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_1 As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_2 As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_3 As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_4 As System.Windows.Forms.ToolStripMenuItem
-    Public WithEvents _aaa_5 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_0 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_1 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_2 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_3 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_4 As System.Windows.Forms.ToolStripMenuItem
+    Public WithEvents _theme_5 As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents inte As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents aide As System.Windows.Forms.ToolStripMenuItem
     Public WithEvents sep1 As System.Windows.Forms.ToolStripSeparator

@@ -57,12 +57,12 @@ Partial Class Frmain
         Me.TWLMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.ENABLEMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.couleur = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_0 = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_1 = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_2 = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_3 = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_4 = New System.Windows.Forms.ToolStripMenuItem
-        Me._aaa_5 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_0 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_1 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_2 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_3 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_4 = New System.Windows.Forms.ToolStripMenuItem
+        Me._theme_5 = New System.Windows.Forms.ToolStripMenuItem
         Me.inte = New System.Windows.Forms.ToolStripMenuItem
         Me.aide = New System.Windows.Forms.ToolStripMenuItem
         Me.sep1 = New System.Windows.Forms.ToolStripSeparator
@@ -84,7 +84,7 @@ Partial Class Frmain
         Me.Label13 = New System.Windows.Forms.Label
         Me.Line2 = New System.Windows.Forms.Label
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument
-        Me.aaa = New Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray(Me.components)
+        Me.theme = New Microsoft.VisualBasic.Compatibility.VB6.ToolStripMenuItemArray(Me.components)
         Me.oblig1 = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
         Me.interdit1 = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
         Me.txtNumber1 = New Microsoft.VisualBasic.Compatibility.VB6.TextBoxArray(Me.components)
@@ -93,7 +93,7 @@ Partial Class Frmain
         CType(Me.PictureAide, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PictureSite, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MainMenu1.SuspendLayout()
-        CType(Me.aaa, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.theme, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.oblig1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.interdit1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtNumber1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -712,54 +712,54 @@ Partial Class Frmain
         '
         'couleur
         '
-        Me.couleur.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._aaa_0, Me._aaa_1, Me._aaa_2, Me._aaa_3, Me._aaa_4, Me._aaa_5})
+        Me.couleur.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me._theme_0, Me._theme_1, Me._theme_2, Me._theme_3, Me._theme_4, Me._theme_5})
         Me.couleur.Image = CType(resources.GetObject("couleur.Image"), System.Drawing.Image)
         Me.couleur.ImageScaling = System.Windows.Forms.ToolStripItemImageScaling.None
         Me.couleur.Name = "couleur"
         Me.couleur.Size = New System.Drawing.Size(168, 38)
         Me.couleur.Text = "&Back color"
         '
-        '_aaa_0
+        '_theme_0
         '
-        Me.aaa.SetIndex(Me._aaa_0, CType(0, Short))
-        Me._aaa_0.Name = "_aaa_0"
-        Me._aaa_0.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_0.Text = "&Salmon"
+        Me.theme.SetIndex(Me._theme_0, CType(0, Short))
+        Me._theme_0.Name = "_theme_0"
+        Me._theme_0.Size = New System.Drawing.Size(152, 22)
+        Me._theme_0.Text = "&Salmon"
         '
-        '_aaa_1
+        '_theme_1
         '
-        Me.aaa.SetIndex(Me._aaa_1, CType(1, Short))
-        Me._aaa_1.Name = "_aaa_1"
-        Me._aaa_1.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_1.Text = "&Light brown"
+        Me.theme.SetIndex(Me._theme_1, CType(1, Short))
+        Me._theme_1.Name = "_theme_1"
+        Me._theme_1.Size = New System.Drawing.Size(152, 22)
+        Me._theme_1.Text = "&Light brown"
         '
-        '_aaa_2
+        '_theme_2
         '
-        Me.aaa.SetIndex(Me._aaa_2, CType(2, Short))
-        Me._aaa_2.Name = "_aaa_2"
-        Me._aaa_2.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_2.Text = "&Beige"
+        Me.theme.SetIndex(Me._theme_2, CType(2, Short))
+        Me._theme_2.Name = "_theme_2"
+        Me._theme_2.Size = New System.Drawing.Size(152, 22)
+        Me._theme_2.Text = "&Beige"
         '
-        '_aaa_3
+        '_theme_3
         '
-        Me.aaa.SetIndex(Me._aaa_3, CType(3, Short))
-        Me._aaa_3.Name = "_aaa_3"
-        Me._aaa_3.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_3.Text = "&Deep brown"
+        Me.theme.SetIndex(Me._theme_3, CType(3, Short))
+        Me._theme_3.Name = "_theme_3"
+        Me._theme_3.Size = New System.Drawing.Size(152, 22)
+        Me._theme_3.Text = "&Deep brown"
         '
-        '_aaa_4
+        '_theme_4
         '
-        Me.aaa.SetIndex(Me._aaa_4, CType(4, Short))
-        Me._aaa_4.Name = "_aaa_4"
-        Me._aaa_4.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_4.Text = "&Sea green"
+        Me.theme.SetIndex(Me._theme_4, CType(4, Short))
+        Me._theme_4.Name = "_theme_4"
+        Me._theme_4.Size = New System.Drawing.Size(152, 22)
+        Me._theme_4.Text = "&Sea green"
         '
-        '_aaa_5
+        '_theme_5
         '
-        Me.aaa.SetIndex(Me._aaa_5, CType(5, Short))
-        Me._aaa_5.Name = "_aaa_5"
-        Me._aaa_5.Size = New System.Drawing.Size(152, 22)
-        Me._aaa_5.Text = "&Blue"
+        Me.theme.SetIndex(Me._theme_5, CType(5, Short))
+        Me._theme_5.Name = "_theme_5"
+        Me._theme_5.Size = New System.Drawing.Size(152, 22)
+        Me._theme_5.Text = "&Blue"
         '
         'inte
         '
@@ -1099,7 +1099,7 @@ Partial Class Frmain
         CType(Me.PictureSite, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainMenu1.ResumeLayout(False)
         Me.MainMenu1.PerformLayout()
-        CType(Me.aaa, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.theme, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.oblig1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.interdit1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.txtNumber1, System.ComponentModel.ISupportInitialize).EndInit()

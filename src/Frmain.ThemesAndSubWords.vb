@@ -22,15 +22,15 @@ Partial Public Class Frmain
     ''' Only one of the six theme items stays checked. Items 0 to 5 are fixed here, so adding a
     ''' theme means widening this loop and the Select below.
     ''' </summary>
-    Public Sub aaa_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles aaa.Click
+    Public Sub theme_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles theme.Click
         Dim i As Short
-        Dim Index As Short = aaa.GetIndex(eventSender)
+        Dim Index As Short = theme.GetIndex(eventSender)
         For i = 0 To 5
             If i <> Index Then
-                aaa(i).Checked = False
+                theme(i).Checked = False
             End If
         Next i
-        aaa(Index).Checked = True
+        theme(Index).Checked = True
 
         ' The index saved is the theme number, not the order of the col subs in this file. Reading
         ' it back must map the same number to the same sub.

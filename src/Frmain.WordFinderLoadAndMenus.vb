@@ -357,9 +357,9 @@ End Sub
         UNITE_H = LARGEUR_REF / 29
         UNITE_V = HAUTEUR_REF / 29
 
-        ' The stored value must be 0 to 5, a valid index of aaa, or the lookup fails.
+        ' The stored value must be 0 to 5, a valid index of theme, or the lookup fails.
         i = GetSetting("CatrootB", "cdesk", "asd", "0")
-        aaa(i).Checked = True
+        theme(i).Checked = True
         Select Case i
             Case 0
                 col0()

@@ -13,7 +13,7 @@ Public Class StartTests
     <Test>
     Public Sub ThemeChangesTheColoursChecksOneItemAndIsRestored()
         Using f = Start(theme:=0)
-            f._aaa_2.PerformClick()
+            f._theme_2.PerformClick()
             Assert.That(f.BackColor.ToArgb(), Iz.EqualTo(Drawing.Color.FromArgb(234, 204, 164).ToArgb()))
             Assert.That(f.Label1.ForeColor, Iz.EqualTo(Drawing.Color.SaddleBrown))
             Assert.That(Checked(f), Iz.EqualTo(New Boolean() {False, False, True, False, False, False}))
@@ -25,7 +25,7 @@ Public Class StartTests
     End Sub
 
     Private Function Checked(ByVal f As Motamo.Frmain) As Boolean()
-        Return New Boolean() {f._aaa_0.Checked, f._aaa_1.Checked, f._aaa_2.Checked, f._aaa_3.Checked, f._aaa_4.Checked, f._aaa_5.Checked}
+        Return New Boolean() {f._theme_0.Checked, f._theme_1.Checked, f._theme_2.Checked, f._theme_3.Checked, f._theme_4.Checked, f._theme_5.Checked}
     End Function
 
     <Test>
