@@ -131,11 +131,10 @@ Partial Public Class Frmain
     End Sub
     Private Sub RCommand10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RCommand10.Click
         Dim a, mots As String
-        Dim i, j, L, flag2, p, f, temp, start, end1, longueur_mbre As Short
+        Dim i, L, flag2, p, f, start, end1, longueur_mbre As Short
         Dim cmd As OleDb.OleDbCommand
         Dim cnn As OleDb.OleDbConnection
         Dim rdr As OleDb.OleDbDataReader
-        Dim zone1 As String
         cnn =
         New OleDb.OleDbConnection(
         "Provider=Microsoft.Jet.OLEDB.4.0;" & _
@@ -167,7 +166,7 @@ Partial Public Class Frmain
         ' is at most tab9.
         If L > 8 Then
             Label8.Visible = False
-            zone1 = MsgBox("Extension search is available only for words from 2 to 8 letters", MsgBoxStyle.OkOnly + MsgBoxStyle.OkOnly, "Motamo")
+            MsgBox("Extension search is available only for words from 2 to 8 letters", MsgBoxStyle.OkOnly, "Motamo")
             Exit Sub
         End If
 
@@ -186,7 +185,7 @@ Partial Public Class Frmain
         For i = 1 To L
             If Mid(mots, i, 1) = "?" Then
                 Label8.Visible = False
-                zone1 = MsgBox("Extension search is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
+                MsgBox("Extension search is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
                 Exit Sub
             End If
         Next
@@ -261,13 +260,12 @@ Partial Public Class Frmain
     End Sub
 
     Private Sub RCommand11_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RCommand11.Click
-        Dim sql(10), a, mots, f As String
-        Dim i, j, L, flag2, p, longueur_mbre As Long
-        Dim start, nb_sql, longueur_max, longueur_min, min, max1, k As Short
+        Dim sql(10), a, mots As String
+        Dim i, j, L, flag2, longueur_mbre As Long
+        Dim start, nb_sql, min, max1 As Short
         Dim cmd(10) As OleDb.OleDbCommand
         Dim cnn As OleDb.OleDbConnection
         Dim rdr(10) As OleDb.OleDbDataReader
-        Dim zone1 As String
 
         SaisieCBox.Text = SaisieCBox.Text.Replace("'", " ")
 
@@ -298,7 +296,7 @@ Partial Public Class Frmain
         result.Font = VB6.FontChangeSize(result.Font, 12)
         If L > 8 Then
             Label8.Visible = False
-            zone1 = MsgBox("hook search is available only for words from 2 to 8 letters", MsgBoxStyle.OkOnly, "Motamo")
+            MsgBox("hook search is available only for words from 2 to 8 letters", MsgBoxStyle.OkOnly, "Motamo")
             Exit Sub
         End If
         If CDbl(result.Tag) = 0 And L > 5 Then
@@ -313,7 +311,7 @@ Partial Public Class Frmain
         For i = 1 To L
             If Mid(mots, i, 1) = "?" Then
                 Label8.Visible = False
-                zone1 = MsgBox("hook search is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
+                MsgBox("hook search is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
                 Exit Sub
             End If
         Next

@@ -67,7 +67,6 @@ Partial Public Class Frmain
                 ReDim sql_end(10)
                 ReDim autre_lettre(10)
                 ReDim lettres(10)
-                Dim separateur As String = Chr(13) & Chr(10)
                 '----------------------------------------------
                 'verif of the number de blank
                 For i = 1 To mot_anagramme
@@ -202,7 +201,6 @@ Partial Public Class Frmain
             Dim lettres(10) As String
             result.Font = VB6.FontChangeSize(result.Font, 12)
             '----------------------------------------------
-            Dim separateur As String = Chr(13) & Chr(10)
             'seek for words => return result
 
             'seek alphagram return klasse_mot
@@ -369,17 +367,13 @@ Partial Public Class Frmain
     Private Sub RImp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles RImp.Click
         Dim nb_maxi_ligne As Long
         Dim nb_page_des_fichiers As Long
-        Dim separateur As String
-        Dim reponse As Object
         nb_maxi_ligne = result.Items.Count
         ' Counts 240 lines per page: 240 items give 1 page, 241 give 2.
         nb_page_des_fichiers = Int((nb_maxi_ligne - 1) / 240) + 1
-        separateur = Chr(13) & Chr(10)
         If result.Items.Count = 0 Then
             MsgBox("     List is empty !      ", MsgBoxStyle.OkOnly, "Print")
         Else
-            reponse = MsgBox("Please make sure your printer is ready " & separateur & "Print list ? ", MsgBoxStyle.YesNo, "printing " & Str(nb_page_des_fichiers) & " page(s)")
-            If reponse = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Please make sure your printer is ready " & vbCrLf & "Print list ? ", MsgBoxStyle.YesNo, "printing " & Str(nb_page_des_fichiers) & " page(s)") = MsgBoxResult.No Then Exit Sub
             NB_DEJA_IMPRIME = 0
             PrintDocument1.Print()
         End If
@@ -429,11 +423,10 @@ Partial Public Class Frmain
             ' with "?" are refused.
             For i = 1 To flag
                 If Mid(mot, i, 1) = "?" Then
-                    Dim v As String = MsgBox("Word checking is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
+                    MsgBox("Word checking is not available with a blank [?]", MsgBoxStyle.OkOnly, "Motamo")
                     Exit Sub
                 End If
             Next
-            Dim separateur As String = Chr(13) & Chr(10)
             ' The table is chosen by the word's length, e.g. a 5-letter word is looked up in tab5.
             oleCMD.CommandText = "Select * FROM tab" & flag & " WHERE mots = ?"
             oleCMD.Parameters.AddWithValue("@mot", SaisieCBox.Text)
@@ -533,7 +526,6 @@ Partial Public Class Frmain
 
     Private Sub txtNumber_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles txtNumber1.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         Dim Index As Short = txtNumber1.GetIndex(eventSender)
 
         ' Keys codes 65–90 are A–Z, 106 is the numeric keypad multiply and 188 is the comma key,

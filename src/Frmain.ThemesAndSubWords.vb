@@ -206,7 +206,7 @@ Partial Public Class Frmain
     ''' n-letter header. n also becomes part of the table name.
     ''' </summary>
     Public Sub tirage(ByRef n As Short)
-        Dim sa, d, tir1, reponse, tirage1 As String
+        Dim sa, tir1, tirage1 As String
         Dim changer, h, te As Short
         Dim tir() As String, tir2() As String
         Dim and_no() As String, and_no2() As String
@@ -230,13 +230,12 @@ Partial Public Class Frmain
         For h = 1 To te
             If Mid(sa, h, 1) = "?" Then
                 Label8.Visible = False
-                d = MsgBox("Search not available with a  blank [?]", , "Motamo")
+                MsgBox("Search not available with a  blank [?]", , "Motamo")
                 Exit Sub
             End If
         Next h
         ' Only indices 1 to 10 are used, so the typed letters must number at most 10.
         ReDim tir(10), tir2(10), and_no(10), and_no2(10)
-        reponse = vbCrLf
         tiragedd = trie(sa)
         changer = 1
         tir2(1) = Mid(tiragedd, 1, 1)

@@ -45,8 +45,7 @@ Partial Public Class Frmain
     Private Sub Code_RCommand2()
 
         Dim i As Short
-        Dim co As String
-        Dim chaine, msg, trou1, trou2, valeur, mot As String
+        Dim chaine, trou1, trou2, valeur, mot As String
         Dim trou3(), trou4(), or_final() As String
 
         Dim t(12) As String
@@ -57,7 +56,6 @@ Partial Public Class Frmain
 		Dim cxn As OleDbConnection
         Dim rdr0() As OleDbDataReader
         Dim allovaleur, compteurlettre As String
-        Const sLineFeed As String = vbCrLf
         Dim cmds(10) As OleDbCommand
 		
         cxn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & My.Application.Info.DirectoryPath & "\" & NOM_DICO & ".MDB;Jet OLEDB:Database Password=YOUR_DB_PASSWORD;")
@@ -78,8 +76,6 @@ Partial Public Class Frmain
 		result.Items.Clear()
 		hidelist.Items.Clear()
 
-        'Cesure lignes
-        co = sLineFeed
         ReDim Actions(10)
         ReDim or_final(26)
         ReDim trou3(26)
@@ -269,7 +265,7 @@ filllarge:
         Label8.Visible = False
         nb_anag.Text = "Number of words : " & result.Items.Count
         nb_anag.Visible = True
-        msg = MsgBox(" Unable to display more than 32736 words" & co & " Please refine yours criteria.",  , "Motamo")
+        MsgBox(" Unable to display more than 32736 words" & vbCrLf & " Please refine yours criteria.",  , "Motamo")
 	End Sub
 
 	Private Sub anag_MouseDown(ByRef Button As Short, ByRef Shift As Short, ByRef X As Single, ByRef Y As Single)
@@ -484,8 +480,7 @@ End Sub
     End Sub
 
     Private Sub PictureSite_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles PictureSite.Click
-        Dim sUrl As String
-        sUrl = ShellExecute(0, "Open", "http://www.wordtools.example/logic2uk.html", "", "", 1)
+        ShellExecute(0, "Open", "http://www.wordtools.example/logic2uk.html", "", "", 1)
     End Sub
 
 	Private Sub nplusun_Click()
@@ -523,7 +518,6 @@ End Sub
 
     Private Sub Interdit1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles interdit1.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Dim Index As Short = interdit1.GetIndex(eventSender)
         Select Case KeyCode
@@ -583,7 +577,6 @@ End Sub
 
     Private Sub Oblig_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles oblig1.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
 
         Dim Index As Short = oblig1.GetIndex(eventSender)
         Select Case KeyCode
