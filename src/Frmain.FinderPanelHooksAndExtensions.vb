@@ -412,7 +412,7 @@ Partial Public Class Frmain
         Dim i As Short
         result.Items.Clear()
         hidelist.Items.Clear()
-        nb_anag.text = ""
+        nb_anag.Text = ""
         ' These index ranges must match the control arrays and the layout loops: 0 to 8 for
         ' letters and required letters, 0 to 5 for forbidden letters.
         For i = 0 To 8
@@ -424,6 +424,6 @@ Partial Public Class Frmain
         For i = 0 To 5
             interdit1.Item(i).Text = ""
         Next
-        txtNumber1.Item(0).focus()
+        txtNumber1.Item(0).Focus()
     End Sub
 End Class

@@ -528,15 +528,14 @@ Partial Public Class Frmain
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Index As Short = txtNumber1.GetIndex(eventSender)
 
-        ' Keys codes 65–90 are A–Z, 106 is the numeric keypad multiply and 188 is the comma key,
-        ' which enters a blank. Setting Text replaces the box content, so each box holds one
-        ' character.
+        ' A letter key gives its letter, the numeric keypad's multiply key "*", and the comma key
+        ' "?", a blank. Setting Text replaces the box content, so each box holds one character.
         Select Case KeyCode
-            Case 65 To 90
+            Case Asc("A") To Asc("Z")
                 txtNumber1(Index).Text = Chr(KeyCode)
-            Case 106
+            Case Keys.Multiply
                 txtNumber1(Index).Text = "*"
-            Case 188
+            Case Keys.Oemcomma
                 txtNumber1(Index).Text = "?"
         End Select
     End Sub

@@ -153,7 +153,7 @@ Suite:
         trou2 = trie(trou1)
 
         'le nombre de lettres du début et de la fin
-        X = Val(Combo1.Text)
+        x = Val(Combo1.Text)
         y = Val(Combo2.Text)
 
 		'on coupe le nombre de lettre
@@ -209,22 +209,22 @@ Suite:
 
         d = 0
         ' Without "*" the pattern fixes the word length, so the upper bound is brought down to
-        ' nbdelig as well. Example: "C?T" with lengths 2 to 6 gives X = 3 and y = 3, so only tab3
+        ' nbdelig as well. Example: "C?T" with lengths 2 to 6 gives x = 3 and y = 3, so only tab3
         ' is queried.
         If deb = False Then
             y = min(nbdelig, y)
         End If
 
         ' The minimum length can never be below the number of fixed positions, nor below 2, the
-        ' shortest table. Example: "C*T" with lengths 2 to 6 gives X = 2 and y = 6, so tab2 to tab6
+        ' shortest table. Example: "C*T" with lengths 2 to 6 gives x = 2 and y = 6, so tab2 to tab6
         ' are queried.
-        X = max(nbdelig, X)
-        If X < 2 Then X = 2
+        x = max(nbdelig, x)
+        If x < 2 Then x = 2
 
-        ' One query per length into tables named tab2 to tab9, stored from cmds(1) onward; y - X +
-        ' 1 must stay at most 10. If X exceeds y no query runs, f stays 0 and "No solution" is
+        ' One query per length into tables named tab2 to tab9, stored from cmds(1) onward; y - x +
+        ' 1 must stay at most 10. If x exceeds y no query runs, f stays 0 and "No solution" is
         ' shown.
-        For i = X To y
+        For i = x To y
             d = d + 1
             ' Quotes are doubled so the pattern cannot end the SQL string literal early.
             Actions(d) = "Select * FROM tab" & i & " WHERE (mots Like '" & Replace(trou1, "'", "''") & "') " & e_or & e_and_not
@@ -233,7 +233,7 @@ Suite:
         cxn.Open()
         ReDim rdr0(10)
 
-        For i = 1 To y - X + 1
+        For i = 1 To y - x + 1
             rdr0(i) = cmds(i).ExecuteReader
             Do While (rdr0(i).Read())
 
